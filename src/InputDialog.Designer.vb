@@ -38,9 +38,9 @@ Partial Class InputDialog
         '
         'txtAnswer
         '
-        Me.txtAnswer.Location = New System.Drawing.Point(66, 13)
+        Me.txtAnswer.Location = New System.Drawing.Point(18, 42)
         Me.txtAnswer.Name = "txtAnswer"
-        Me.txtAnswer.Size = New System.Drawing.Size(166, 30)
+        Me.txtAnswer.Size = New System.Drawing.Size(214, 30)
         Me.txtAnswer.TabIndex = 1
         '
         'btnOK
